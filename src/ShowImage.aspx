@@ -1,0 +1,2 @@
+<%@ Page AutoEventWireup="false" Inherits="ePadInkSample.ShowImage" %>
+<form id="frmShowImage" runat="server"></form>
