@@ -59,6 +59,7 @@ Public Class UserMain
                 If (CStr(objUser("State")) <> "") Then
                     ddlStates.SelectedValue = objUser("State")
                 End If
+                txtCountry.Text = objUser("Country")
                 txtCCNo.Text = objUser("CCNo")
                 If (CStr(objUser("CCExpDate")) <> "") Then
                     strExpDate = objUser("CCExpDate")
