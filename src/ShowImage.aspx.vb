@@ -36,6 +36,11 @@ Public Class ShowImage
 	Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		Dim image As Byte()
 
+		'-- only administrators see the stored signatures
+		If Session("USER_TYPE") <> "1" Then
+			Response.Redirect("Default.aspx")
+		End If
+
 		'-------------------------------------------
 		' Get the image data from the database
 		'-------------------------------------------

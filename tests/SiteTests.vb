@@ -72,6 +72,8 @@ Public Class SiteTests
         Dim image As HttpResponseMessage = admin.Client.GetAsync("ShowImage.aspx?UserID=" & userID).Result
         Assert.Equal("image/jpeg", image.Content.Headers.ContentType.MediaType)
         Assert.Equal(signature, image.Content.ReadAsByteArrayAsync().Result)
+        signer.Open("ShowImage.aspx?UserID=" & userID)
+        Assert.Equal("/Default.aspx", signer.Url)
     End Sub
 
     <Fact>
@@ -111,7 +113,7 @@ Public Class SiteTests
     <InlineData("")>
     <InlineData("?UserID=999999999")>
     Public Sub ShowImageWithoutAStoredRecordSaysSo(ByVal query As String)
-        Assert.Contains("Could not generate the image", New Visitor().Open("ShowImage.aspx" & query))
+        Assert.Contains("Could not generate the image", SignIn("admin", "admin").Open("ShowImage.aspx" & query))
     End Sub
 
     <Fact>
