@@ -31,7 +31,7 @@ Public Class ShowImage
 
 #End Region
 
-    Dim m_errorMessage As string
+    Dim m_errorMessage As String
 
 	Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		Dim image As Byte()
@@ -56,9 +56,9 @@ Public Class ShowImage
 			Response.BinaryWrite(image)
 			Response.End()
 		Else
-			Response.Write(("Could not generate the image"))
+			Response.Write("Could not generate the image")
 		End If
-	End sub
+	End Sub
 
     '-----------------------------------------------------
     ' GetImageBytes() - Get the image data from the
@@ -66,7 +66,7 @@ Public Class ShowImage
     '-----------------------------------------------------
     Private Function GetImageBytes() As Byte()
         '---------------------------------------------------------------------------------------------
-        '         Change 2 - We have a new database structure. In this demo this function will simply
+        '         We have a new database structure. In this demo this function will simply
         '         extract the image data from the database and not bother with any values in the bitmap. 
         '---------------------------------------------------------------------------------------------
 
@@ -104,12 +104,12 @@ Public Class ShowImage
             dr = sqlCmd.ExecuteReader()
             If (dr.HasRows) Then
                 dr.Read()
-                buffer = (CType(dr("SignatureImage"), Byte()))
+                buffer = CType(dr("SignatureImage"), Byte())
             End If
 
         Catch exp As Exception
             buffer = Nothing
-            m_errorMessage = exp.Message.ToString
+            m_errorMessage = exp.Message
         Finally
             If Not (dr Is Nothing) Then
                 If Not dr.IsClosed Then dr.Close()
