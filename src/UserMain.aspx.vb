@@ -42,7 +42,6 @@ Public Class UserMain
 
                 ' fill up the page with existing user data
 
-                objUser = New Hashtable()
                 objUser = Session("USER_DATA")
 
                 txtFirstName.Text = objUser("FirstName")
